@@ -1,0 +1,217 @@
+Imports System.IO
+
+
+Public Class Rbat
+    ''' <summary>
+    ''' Shared by the script writer, MarkDir and WriteCall, and each of them replaces it.
+    ''' </summary>
+    Dim myFileWriter As StreamWriter
+    Dim Rpath As String
+    Public dir As System.IO.DirectoryInfo
+    Public reporttext As String
+    Public datatext As String
+    Public cdir As System.IO.DirectoryInfo
+    Public tempdir As String
+    Public head() As String
+    Public labels() As String
+    ''' <summary>
+    ''' 1 after a failed run, 0 otherwise, as set by ReadReport and SetError.
+    ''' </summary>
+    Public err As Integer = 0
+
+
+    Public Sub Setpath()
+
+        Dim openFile As New OpenFileDialog
+
+        Dim d As String
+        d = Application.StartupPath
+        Dim rloc As String
+        tempdir = System.IO.Path.GetTempPath()
+        ' The trailing backslash lets later paths append file names directly, as in tempdir &
+        ' "temp.R".
+        tempdir += "burrlioz\"
+
+        ' Clearing the folder keeps MARK.txt, report.txt or labels.txt from an earlier session
+        ' from being read as this run's output.
+        If My.Computer.FileSystem.DirectoryExists(tempdir) Then My.Computer.FileSystem.DeleteDirectory(tempdir, FileIO.DeleteDirectoryOption.DeleteAllContents)
+        System.IO.Directory.CreateDirectory(tempdir)
+
+
+        Dim mydir As DirectoryInfo
+        mydir = New DirectoryInfo(d.ToString() + "\Rtemp")
+        If mydir.Exists Then
+            dir = mydir
+        Else
+            MsgBox("No R functions - corrupt installation.  Reinstall.")
+        End If
+
+        If IO.File.Exists(tempdir + "\" + ".RData") Then IO.File.Delete(tempdir + "\" + ".RData")
+
+        If IO.File.Exists(dir.ToString() + "\.RData") Then
+            Dim file1 As String = dir.ToString() + "\.RData"
+            Dim file2 As String = tempdir + ".RData"
+            System.IO.File.Copy(file1, file2)
+        Else
+            MsgBox("No R functions - corrupt installation.  Reinstall.")
+        End If
+
+        If IO.File.Exists(tempdir.ToString() + "\labels.txt") Then IO.File.Delete(tempdir.ToString() + "\labels.txt")
+
+
+        ' The machine-wide install is tried first, then the per-user one.
+        Dim s2 As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\R-core\R", "InstallPath", Nothing), String)
+        rloc = Nothing
+        If Not String.IsNullOrEmpty(s2) Then
+            rloc = s2 + "\bin\R.exe"
+        Else
+            s2 = CType(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\R-core\R", "InstallPath", Nothing), String)
+            If Not String.IsNullOrEmpty(s2) Then
+                rloc = s2 + "\bin\R.exe"
+            End If
+        End If
+
+        If String.IsNullOrEmpty(rloc) Then
+            MsgBox("cannot find location of R.exe, please select location")
+            openFile.ShowDialog()
+            rloc = openFile.FileName
+            rloc = rloc + "\bin\R.exe"
+
+        End If
+        Rpath = rloc
+
+
+    End Sub
+
+    Public Sub Write(ByVal str As String)
+        myFileWriter.Write(str)
+    End Sub
+    Public Sub WriteLine(ByVal str As String)
+
+        myFileWriter.WriteLine(str)
+    End Sub
+    Public Sub Exec()
+        ' Open must have been called first. Afterwards the field holds a closed writer, so the
+        ' next script needs Open again.
+        myFileWriter.Close()
+
+
+        Dim proc As Process
+        Dim proc_info As ProcessStartInfo
+        Dim R_CMD As String
+
+        ' The paths are quoted so a temp folder with spaces still passes as single arguments.
+        R_CMD = "CMD BATCH """ & tempdir & "temp.R "" """ & tempdir & "temp.Rout"""
+        proc_info = New ProcessStartInfo(Rpath, R_CMD)
+        proc_info.WorkingDirectory = tempdir
+        WriteCall(Rpath, R_CMD, tempdir)
+        proc_info.CreateNoWindow = True
+        proc_info.UseShellExecute = False
+        ' MARK.txt is created before every run, and ReadReport, SetError and ReadData read its
+        ' presence afterwards as a failure, so only its removal during the run counts as success.
+        MarkDir()
+
+        Cursor.Current = Cursors.WaitCursor
+        proc = Process.Start(proc_info)
+        ' This blocks the UI thread until R exits.
+        proc.WaitForExit()
+        MessageBox.Show("R call completed")
+        Cursor.Current = Cursors.Default
+
+    End Sub
+    Public Sub Open()
+        myFileWriter = My.Computer.FileSystem.OpenTextFileWriter(tempdir & "\temp.R", False, System.Text.Encoding.ASCII)
+
+    End Sub
+    Public Sub Close()
+        myFileWriter.Close()
+    End Sub
+    Public Sub ReadReport()
+
+        Dim tr As TextReader
+        If IO.File.Exists(tempdir & "\MARK.txt") Then
+            MessageBox.Show("Error -  see log window")
+            If IO.File.Exists(tempdir.ToString() & "\labels.txt") Then IO.File.Delete(tempdir.ToString() & "\labels.txt")
+
+            err = 1
+            ' On failure the report shows R's own batch output instead of report.txt.
+            tr = New StreamReader(tempdir & "\temp.Rout")
+        Else
+            tr = New StreamReader(tempdir & "\report.txt")
+            err = 0
+        End If
+        reporttext = tr.ReadToEnd
+        tr.Close()
+    End Sub
+    Public Sub header(ByVal str As String)
+        Dim tr As TextReader
+        tr = New StreamReader(str)
+        ' Only the first line is read and split on commas.
+        head = tr.ReadLine.Split(","c)
+    End Sub
+
+    Public Sub readlabels(ByVal str As String)
+        Dim tr As TextReader
+        tr = New StreamReader(tempdir & str)
+        labels = tr.ReadToEnd.Split(","c)
+        tr.Close()
+    End Sub
+
+    Public Sub SetError()
+        If IO.File.Exists(tempdir & "\MARK.txt") Then
+            err = 1
+        Else
+            err = 0
+        End If
+    End Sub
+    Public Sub ReadData()
+        SetError()
+        ' On failure datatext keeps its previous value.
+        If err = 0 Then
+
+            Dim tr As TextReader
+            tr = New StreamReader(tempdir & "\DATA.txt")
+            datatext = tr.ReadToEnd
+            tr.Close()
+        End If
+    End Sub
+    Public Sub MarkDir()
+        myFileWriter = My.Computer.FileSystem.OpenTextFileWriter(tempdir & "\MARK.txt", False, System.Text.Encoding.ASCII)
+        myFileWriter.Write("Z")
+        myFileWriter.Close()
+    End Sub
+    Public Sub WriteCall(ByVal s1 As String, ByVal s2 As String, ByVal s3 As String)
+
+        myFileWriter = My.Computer.FileSystem.OpenTextFileWriter(tempdir & "\CALL.txt", False, System.Text.Encoding.ASCII)
+        myFileWriter.Write(s1)
+        myFileWriter.Write(" ")
+        myFileWriter.Write(s2)
+        myFileWriter.WriteLine()
+        myFileWriter.WriteLine(s3)
+        myFileWriter.Close()
+
+    End Sub
+    Public Function ReadResult()
+        Dim tr As TextReader
+        tr = New StreamReader(tempdir & "presult.txt")
+        Dim str As String
+        Dim r
+        str = tr.ReadToEnd
+        ' Fields are separated by colons.
+        r = str.Split(":"c)
+        tr.Close()
+        Return r
+    End Function
+    Public Function ReadLog()
+        Dim tr As TextReader
+        tr = New StreamReader(tempdir & "LOGFILE")
+        Dim str As String
+        str = tr.ReadToEnd
+        tr.Close()
+        Return str
+    End Function
+    Public Sub ClearLog()
+        If IO.File.Exists(tempdir.ToString() & "\LOGFILE") Then IO.File.Delete(tempdir.ToString() & "\LOGFILE")
+    End Sub
+
+End Class
