@@ -28,9 +28,9 @@ Public Class Rbat
         d = Application.StartupPath
         Dim rloc As String
         tempdir = System.IO.Path.GetTempPath()
-        ' The trailing backslash lets later paths append file names directly, as in tempdir &
+        ' The trailing separator lets later paths append file names directly, as in tempdir &
         ' "temp.R".
-        tempdir += "burrlioz\"
+        tempdir += "burrlioz" & IO.Path.DirectorySeparatorChar
 
         ' Clearing the folder keeps MARK.txt, report.txt or labels.txt from an earlier session
         ' from being read as this run's output.
