@@ -13,6 +13,8 @@ Public Class Dialog3
     Private Sub Dialog3_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Order sets each unit's list index; keep Not specified first, as Load selects index 0.
         Dim Units = New String() {"Not specified", "milligrams per litre", "micrograms per litre", "grams per litre", "percent (%)", "milligrams per kilogram (mg/kg)", "micrograms per kilogram", "moles per litre (mol/L)", "millimoles per litre (mmol/L)", "micromoles per litre"}
+        ' Load runs at each ShowDialog of the same dialog: start the list afresh.
+        ListBox3.Items.Clear()
         For Each unit As String In Units
             ListBox3.Items.Add(unit)
         Next

@@ -3,9 +3,9 @@ Public Class DialogTests
     <Fact>
     Public Sub Dialog2_OK_confirms_and_Cancel_does_not()
         Dim d As New Dialog2
-        Answer(Sub() d.OK_Button.PerformClick())
+        Answer(Of Dialog2)(Sub(x) x.OK_Button.PerformClick())
         Assert.Equal(DialogResult.OK, d.ShowDialog())
-        Answer(Sub() d.Cancel_Button.PerformClick())
+        Answer(Of Dialog2)(Sub(x) x.Cancel_Button.PerformClick())
         Assert.Equal(DialogResult.Cancel, d.ShowDialog())
     End Sub
 
@@ -13,23 +13,27 @@ Public Class DialogTests
     Public Sub Dialog3_lists_units_and_keeps_what_OK_returns()
         Dim d As New Dialog3
         Dim units As Integer, first As Object = Nothing
-        Answer(Sub()
-                   units = d.ListBox3.Items.Count
-                   first = d.ListBox3.SelectedItem
-                   d.TextBox2.Text = "Zinc"
-                   d.ListBox3.SelectedIndex = 2
-                   d.TextBox3.Text = "pond"
-                   d.OK_Button.PerformClick()
-               End Sub)
+        Answer(Of Dialog3)(Sub(x)
+                               units = x.ListBox3.Items.Count
+                               first = x.ListBox3.SelectedItem
+                               x.TextBox2.Text = "Zinc"
+                               x.ListBox3.SelectedIndex = 2
+                               x.TextBox3.Text = "pond"
+                               x.OK_Button.PerformClick()
+                           End Sub)
         Assert.Equal(DialogResult.OK, d.ShowDialog())
         Assert.Equal(10, units)
         Assert.Equal("Not specified", first)
         Assert.Equal("Zinc", d.TextBox2.Text)
         Assert.Equal("micrograms per litre", d.ListBox3.SelectedItem)
         Assert.Equal("pond", d.TextBox3.Text)
-        Dim c As New Dialog3
-        Answer(Sub() c.Cancel_Button.PerformClick())
-        Assert.Equal(DialogResult.Cancel, c.ShowDialog())
+        ' Shown again, as the main window's default instance is, it lists each unit once.
+        Answer(Of Dialog3)(Sub(x)
+                               units = x.ListBox3.Items.Count
+                               x.Cancel_Button.PerformClick()
+                           End Sub)
+        Assert.Equal(DialogResult.Cancel, d.ShowDialog())
+        Assert.Equal(10, units)
     End Sub
 
 End Class

@@ -12,15 +12,28 @@ End Class
 
 Module Ui
 
-    ' Runs act from the message loop of the next modal dialog, as a person answering it would.
-    Sub Answer(act As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               t.Dispose()
-                               act()
-                           End Sub
-        t.Start()
+    ' Answers the next modal dialog of type T that opens, from its own message loop, as a person would.
+    ' When none has opened after five seconds, it closes the modal dialogs that are open instead, so that
+    ' a test waiting on a dialog that never comes fails rather than hangs.
+    Sub Answer(Of T As Form)(act As Action(Of T))
+        Dim tm As New Timer With {.Interval = 100}
+        Dim ticks = 0
+        AddHandler tm.Tick, Sub()
+                                Dim modal = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                                Dim d = modal.OfType(Of T)().FirstOrDefault()
+                                ticks += 1
+                                If d Is Nothing AndAlso ticks < 50 Then Return
+                                tm.Dispose()
+                                If d IsNot Nothing Then act(d) Else modal.ForEach(Sub(f) f.Close())
+                            End Sub
+        tm.Start()
     End Sub
+
+    ' Writes a .csv file for a test to load, and returns its path.
+    Function Csv(name As String, ParamArray rows As String()) As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), name)
+        IO.File.WriteAllLines(file, rows)
+        Return file
+    End Function
 
 End Module
