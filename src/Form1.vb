@@ -33,4 +33,39 @@ Public Class Form1
         Button2.Enabled = True
     End Sub
 
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        Rb.ClearLog()
+        Rb.Open()
+        Rb.WriteLine("d <- read.csv(" & Rstring(datafile.Replace("\", "/")) & ")")
+        Rb.WriteLine("sink(""report.txt"")")
+        Rb.WriteLine("cat(""Toxicant:"", " & Rstring(toxicant) & ", ""\nUnits:"", " & Rstring(units) & ", ""\nNotes:"", " & Rstring(notes) & ", ""\n\n"")")
+        Rb.WriteLine("print(summary(d))")
+        Rb.WriteLine("sink()")
+        Rb.WriteLine("write.csv(d, ""DATA.txt"", row.names = FALSE)")
+        Rb.WriteLine("cat(as.character(d[[1]]), sep = "","", file = ""labels.txt"")")
+        Rb.WriteLine("cat(nrow(d), ncol(d), sep = "":"", file = ""presult.txt"")")
+        Rb.WriteLine("cat(""Read"", nrow(d), ""rows\n"", file = ""LOGFILE"")")
+        Rb.WriteLine("unlink(""MARK.txt"")")
+        Rb.Exec()
+        Rb.ReadReport()
+        TextBox1.Text = Rb.reporttext
+        If Rb.err = 0 Then
+            Rb.ReadData()
+            TextBox2.Text = Rb.datatext
+            Rb.readlabels("labels.txt")
+            ListBox1.Items.Clear()
+            ListBox1.Items.AddRange(Rb.labels)
+            Dim result = Rb.ReadResult()
+            Label1.Text = result(0) & " rows, " & result(1) & " columns"
+            TextBox1.AppendText(vbCrLf & Rb.ReadLog())
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' s as an R string literal, with backslash and double quote escaped.
+    ''' </summary>
+    Private Function Rstring(ByVal s As String) As String
+        Return """" & s.Replace("\", "\\").Replace("""", "\""") & """"
+    End Function
+
 End Class
