@@ -48,7 +48,7 @@ Public Class Rbat
 
         If IO.File.Exists(tempdir + "\" + ".RData") Then IO.File.Delete(tempdir + "\" + ".RData")
 
-        If IO.File.Exists(dir.ToString() + "\.RData") Then
+        If dir IsNot Nothing AndAlso IO.File.Exists(dir.ToString() + "\.RData") Then
             Dim file1 As String = dir.ToString() + "\.RData"
             Dim file2 As String = tempdir + ".RData"
             System.IO.File.Copy(file1, file2)
@@ -75,7 +75,6 @@ Public Class Rbat
             MsgBox("cannot find location of R.exe, please select location")
             openFile.ShowDialog()
             rloc = openFile.FileName
-            rloc = rloc + "\bin\R.exe"
 
         End If
         Rpath = rloc
@@ -148,6 +147,7 @@ Public Class Rbat
         tr = New StreamReader(str)
         ' Only the first line is read and split on commas.
         head = tr.ReadLine.Split(","c)
+        tr.Close()
     End Sub
 
     Public Sub readlabels(ByVal str As String)
