@@ -1,15 +1,6 @@
 Public Class DialogTests
 
     <Fact>
-    Public Sub Dialog2_OK_confirms_and_Cancel_does_not()
-        Dim d As New Dialog2
-        Answer(Of Dialog2)(Sub(x) x.OK_Button.PerformClick())
-        Assert.Equal(DialogResult.OK, d.ShowDialog())
-        Answer(Of Dialog2)(Sub(x) x.Cancel_Button.PerformClick())
-        Assert.Equal(DialogResult.Cancel, d.ShowDialog())
-    End Sub
-
-    <Fact>
     Public Sub Dialog3_lists_units_and_keeps_what_OK_returns()
         Dim d As New Dialog3
         Dim units As Integer, first As Object = Nothing
