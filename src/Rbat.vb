@@ -39,7 +39,7 @@ Public Class Rbat
 
 
         Dim mydir As DirectoryInfo
-        mydir = New DirectoryInfo(d.ToString() + "\Rtemp")
+        mydir = New DirectoryInfo(d + "\Rtemp")
         If mydir.Exists Then
             dir = mydir
         Else
@@ -56,16 +56,16 @@ Public Class Rbat
             MsgBox("No R functions - corrupt installation.  Reinstall.")
         End If
 
-        If IO.File.Exists(tempdir.ToString() + "\labels.txt") Then IO.File.Delete(tempdir.ToString() + "\labels.txt")
+        If IO.File.Exists(tempdir + "\labels.txt") Then IO.File.Delete(tempdir + "\labels.txt")
 
 
         ' The machine-wide install is tried first, then the per-user one.
-        Dim s2 As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\R-core\R", "InstallPath", Nothing), String)
+        Dim s2 As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\R-core\R", "InstallPath", Nothing)
         rloc = Nothing
         If Not String.IsNullOrEmpty(s2) Then
             rloc = s2 + "\bin\R.exe"
         Else
-            s2 = CType(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\R-core\R", "InstallPath", Nothing), String)
+            s2 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\R-core\R", "InstallPath", Nothing)
             If Not String.IsNullOrEmpty(s2) Then
                 rloc = s2 + "\bin\R.exe"
             End If
@@ -130,7 +130,7 @@ Public Class Rbat
         Dim tr As TextReader
         If IO.File.Exists(tempdir & "\MARK.txt") Then
             MessageBox.Show("Error -  see log window")
-            If IO.File.Exists(tempdir.ToString() & "\labels.txt") Then IO.File.Delete(tempdir.ToString() & "\labels.txt")
+            If IO.File.Exists(tempdir & "\labels.txt") Then IO.File.Delete(tempdir & "\labels.txt")
 
             err = 1
             ' On failure the report shows R's own batch output instead of report.txt.
@@ -211,7 +211,7 @@ Public Class Rbat
         Return str
     End Function
     Public Sub ClearLog()
-        If IO.File.Exists(tempdir.ToString() & "\LOGFILE") Then IO.File.Delete(tempdir.ToString() & "\LOGFILE")
+        If IO.File.Exists(tempdir & "\LOGFILE") Then IO.File.Delete(tempdir & "\LOGFILE")
     End Sub
 
 End Class
