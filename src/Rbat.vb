@@ -24,8 +24,6 @@ Public Class Rbat
 
         Dim openFile As New OpenFileDialog
 
-        Dim d As String
-        d = Application.StartupPath
         Dim rloc As String
         tempdir = System.IO.Path.GetTempPath()
         ' The trailing separator lets later paths append file names directly, as in tempdir &
@@ -39,19 +37,17 @@ Public Class Rbat
 
 
         Dim mydir As DirectoryInfo
-        mydir = New DirectoryInfo(d + "\Rtemp")
+        mydir = New DirectoryInfo(Application.StartupPath + "\Rtemp")
         If mydir.Exists Then
             dir = mydir
         Else
             MsgBox("No R functions - corrupt installation.  Reinstall.")
         End If
 
-        If IO.File.Exists(tempdir + "\" + ".RData") Then IO.File.Delete(tempdir + "\" + ".RData")
+        If IO.File.Exists(tempdir + "\.RData") Then IO.File.Delete(tempdir + "\.RData")
 
         If dir IsNot Nothing AndAlso IO.File.Exists(dir.ToString() + "\.RData") Then
-            Dim file1 As String = dir.ToString() + "\.RData"
-            Dim file2 As String = tempdir + ".RData"
-            System.IO.File.Copy(file1, file2)
+            System.IO.File.Copy(dir.ToString() + "\.RData", tempdir + ".RData")
         Else
             MsgBox("No R functions - corrupt installation.  Reinstall.")
         End If
