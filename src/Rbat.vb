@@ -56,14 +56,14 @@ Public Class Rbat
 
 
         ' The machine-wide install is tried first, then the per-user one.
-        Dim s2 As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\R-core\R", "InstallPath", Nothing)
+        Dim installPath As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\R-core\R", "InstallPath", Nothing)
         rloc = Nothing
-        If Not String.IsNullOrEmpty(s2) Then
-            rloc = s2 + "\bin\R.exe"
+        If Not String.IsNullOrEmpty(installPath) Then
+            rloc = installPath + "\bin\R.exe"
         Else
-            s2 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\R-core\R", "InstallPath", Nothing)
-            If Not String.IsNullOrEmpty(s2) Then
-                rloc = s2 + "\bin\R.exe"
+            installPath = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\R-core\R", "InstallPath", Nothing)
+            If Not String.IsNullOrEmpty(installPath) Then
+                rloc = installPath + "\bin\R.exe"
             End If
         End If
 
@@ -138,17 +138,17 @@ Public Class Rbat
         reporttext = tr.ReadToEnd
         tr.Close()
     End Sub
-    Public Sub header(ByVal str As String)
+    Public Sub header(ByVal file As String)
         Dim tr As TextReader
-        tr = New StreamReader(str)
+        tr = New StreamReader(file)
         ' Only the first line is read and split on commas.
         head = tr.ReadLine.Split(","c)
         tr.Close()
     End Sub
 
-    Public Sub readlabels(ByVal str As String)
+    Public Sub readlabels(ByVal file As String)
         Dim tr As TextReader
-        tr = New StreamReader(tempdir & str)
+        tr = New StreamReader(tempdir & file)
         labels = tr.ReadToEnd.Split(","c)
         tr.Close()
     End Sub
@@ -176,14 +176,14 @@ Public Class Rbat
         myFileWriter.Write("Z")
         myFileWriter.Close()
     End Sub
-    Public Sub WriteCall(ByVal s1 As String, ByVal s2 As String, ByVal s3 As String)
+    Public Sub WriteCall(ByVal program As String, ByVal arguments As String, ByVal workingDirectory As String)
 
         myFileWriter = My.Computer.FileSystem.OpenTextFileWriter(tempdir & "\CALL.txt", False, System.Text.Encoding.ASCII)
-        myFileWriter.Write(s1)
+        myFileWriter.Write(program)
         myFileWriter.Write(" ")
-        myFileWriter.Write(s2)
+        myFileWriter.Write(arguments)
         myFileWriter.WriteLine()
-        myFileWriter.WriteLine(s3)
+        myFileWriter.WriteLine(workingDirectory)
         myFileWriter.Close()
 
     End Sub
@@ -191,12 +191,12 @@ Public Class Rbat
         Dim tr As TextReader
         tr = New StreamReader(tempdir & "presult.txt")
         Dim str As String
-        Dim r
+        Dim fields
         str = tr.ReadToEnd
         ' Fields are separated by colons.
-        r = str.Split(":"c)
+        fields = str.Split(":"c)
         tr.Close()
-        Return r
+        Return fields
     End Function
     Public Function ReadLog()
         Dim tr As TextReader
