@@ -190,11 +190,9 @@ Public Class Rbat
     Public Function ReadResult()
         Dim tr As TextReader
         tr = New StreamReader(tempdir & "presult.txt")
-        Dim str As String
         Dim fields
-        str = tr.ReadToEnd
         ' Fields are separated by colons.
-        fields = str.Split(":"c)
+        fields = tr.ReadToEnd.Split(":"c)
         tr.Close()
         Return fields
     End Function
